@@ -121,7 +121,7 @@ Public Class ScreenSaverTest
     End Sub
 
 
-    Private Sub ScreenSaverTest_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub ScreenSaverTest_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ScreenSaver.SetScreenSaverActive(If(ssIsActive, [TRUE], [FALSE]))
         ScreenSaver.SetScreenSaverTimeout(ssSaveTimeout)
