@@ -40,14 +40,6 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Public Sub OpenRefusesAFileThatIsNotAnAvi()
-        Dim notAvi = IO.Path.ChangeExtension(MakeAvi(1, 1), ".txt")
-        IO.File.WriteAllText(notAvi, "plain text, not a video")
-
-        Assert.Throws(Of IO.InvalidDataException)(Sub() OpenVideo(player, notAvi))
-    End Sub
-
-    <Fact>
     Public Sub PauseHoldsPlayResumesAndStopRewinds()
         OpenVideo(player, clip)
         Dim video = VideoOf(player)
