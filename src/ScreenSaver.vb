@@ -15,10 +15,15 @@ Public Class ScreenSaver
     Private Declare Function PostMessage Lib "user32" Alias "PostMessageA" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As Boolean
     Public Declare Function GetForegroundWindow Lib "user32" () As IntPtr
 
+    ''' <summary>Reads one value through a SPI_GET... action.</summary>
+    Private Shared Function GetValue(ByVal action As Integer) As Integer
+        Dim value As Integer = 0
+        SystemParametersInfo(action, 0, value, 0)
+        Return value
+    End Function
+
     Public Shared Function GetScreenSaverActive() As Boolean
-        Dim isActive As Integer = 0
-        SystemParametersInfo(SPI_GETSCREENSAVEACTIVE, 0, isActive, 0)
-        Return isActive <> 0
+        Return GetValue(SPI_GETSCREENSAVEACTIVE) <> 0
     End Function
 
     Public Shared Sub SetScreenSaverActive(ByVal Active As Integer)
@@ -27,9 +32,7 @@ Public Class ScreenSaver
 
     ''' <summary>Seconds of idle time before the screen saver starts.</summary>
     Public Shared Function GetScreenSaverTimeout() As Integer
-        Dim value As Integer = 0
-        SystemParametersInfo(SPI_GETSCREENSAVETIMEOUT, 0, value, 0)
-        Return value
+        Return GetValue(SPI_GETSCREENSAVETIMEOUT)
     End Function
 
     Public Shared Sub SetScreenSaverTimeout(ByVal Value As Integer)
@@ -37,9 +40,7 @@ Public Class ScreenSaver
     End Sub
 
     Public Shared Function GetScreenSaverRunning() As Boolean
-        Dim isRunning As Integer = 0
-        SystemParametersInfo(SPI_GETSCREENSAVERRUNNING, 0, isRunning, 0)
-        Return isRunning <> 0
+        Return GetValue(SPI_GETSCREENSAVERRUNNING) <> 0
     End Function
 
     ''' <summary>While the screen saver runs, its window is the foreground one.</summary>

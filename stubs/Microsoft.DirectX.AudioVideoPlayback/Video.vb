@@ -7,7 +7,6 @@ Imports System.Windows.Forms
 Public Class Video
     Implements IDisposable
 
-    Private ReadOnly length As Double
     Private ReadOnly clock As New Stopwatch
     Private startPosition As Double
 
@@ -31,20 +30,16 @@ Public Class Video
                 Throw New InvalidDataException(fileName & " is not an AVI file.")
             End If
         End Using
-        length = BitConverter.ToUInt32(header, 32) * CDbl(BitConverter.ToUInt32(header, 48)) / 1000000
+        Duration = BitConverter.ToUInt32(header, 32) * CDbl(BitConverter.ToUInt32(header, 48)) / 1000000
     End Sub
 
     ''' <summary>Length in seconds.</summary>
     Public ReadOnly Property Duration As Double
-        Get
-            Return length
-        End Get
-    End Property
 
     ''' <summary>Seconds from the start; runs on while playing and stops at the end.</summary>
     Public Property CurrentPosition As Double
         Get
-            Return Math.Min(startPosition + clock.Elapsed.TotalSeconds, length)
+            Return Math.Min(startPosition + clock.Elapsed.TotalSeconds, Duration)
         End Get
         Set(ByVal value As Double)
             startPosition = value
