@@ -125,6 +125,7 @@ Public Class ScreenSaverTest
 
         ScreenSaver.SetScreenSaverActive(If(ssIsActive, [TRUE], [FALSE]))
         ScreenSaver.SetScreenSaverTimeout(ssSaveTimeout)
+        killTimer.Dispose()
 
     End Sub
 

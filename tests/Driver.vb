@@ -10,7 +10,7 @@ Imports Xunit
 ''' <summary>Drives the program's windows as a user does, on the test's own thread.</summary>
 Friend Module Driver
 
-    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Friend Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ''' <summary>Builds the main form as My.Application does at start, and shows it.</summary>
     Friend Function StartPlayer() As Global.DadsAVIPlayer.Form1
@@ -58,8 +58,8 @@ Friend Module Driver
         target.GetType().GetMethod(method, Hidden).Invoke(target, New Object() {args})
     End Sub
 
-    Friend Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
-        Dim limit = DateTime.Now.AddSeconds(10)
+    Friend Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
+        Dim limit = DateTime.Now.AddSeconds(seconds)
         Do Until condition() OrElse DateTime.Now > limit
             Application.DoEvents()
             Threading.Thread.Sleep(20)

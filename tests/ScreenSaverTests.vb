@@ -61,9 +61,15 @@ Public Class ScreenSaverTests
     Public Sub CloseRestoresTheSettingsReadWhenOpened()
         Dim window = OpenScreenSaverWindow()
         window.buttonActivate.PerformClick()
+        CType(window.Controls.Find("entryKillPeriod", True)(0), NumericUpDown).Value = 1
+        window.buttonStartStopTimer.PerformClick()
+        WaitFor(Function() window.valueKillState.Text = "1")
 
         window.buttonClose.PerformClick()
+        Dim killState = GetType(ScreenSaverTest).GetField("killState", Hidden)
+        Dim stateAtClose = killState.GetValue(window)
 
+        Assert.False(WaitFor(Function() Not stateAtClose.Equals(killState.GetValue(window)), 2.5), "the kill timer still ticks")
         Assert.True(window.IsDisposed)
         Assert.Contains("timeout:  300 ", Xset("q"))
     End Sub
