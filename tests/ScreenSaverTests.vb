@@ -63,7 +63,7 @@ Public Class ScreenSaverTests
         window.buttonActivate.PerformClick()
         CType(window.Controls.Find("entryKillPeriod", True)(0), NumericUpDown).Value = 1
         window.buttonStartStopTimer.PerformClick()
-        WaitFor(Function() window.valueKillState.Text = "1")
+        Assert.True(WaitFor(Function() window.valueKillState.Text = "1"))
 
         window.buttonClose.PerformClick()
         Dim killState = GetType(ScreenSaverTest).GetField("killState", Hidden)
