@@ -44,6 +44,8 @@ Public Class Form1
             currentVideo.ShowCursor()
             lblTimer.Enabled = True
             videoPlaying = True
+        Else
+            Exit Sub
         End If
 
         'make buttons enabled and unchecked
@@ -62,10 +64,11 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Shared by the menu and context menu items, whose states are always set together. Requires
-    ''' currentVideo to be set.
+    ''' Shared by the menu and context menu items, whose states are always set together. Does
+    ''' nothing until a file is opened.
     ''' </summary>
     Private Sub mnuPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlay.Click, cmPlay.Click
+        If currentVideo Is Nothing Then Return
         mnuPlay.Checked = True
         cmPlay.Checked = True
         currentVideo.Play()
@@ -92,6 +95,7 @@ Public Class Form1
     End Sub
 
     Private Sub mnuPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPause.Click, cmPause.Click
+        If currentVideo Is Nothing Then Return
         mnuPause.Checked = True
         cmPause.Checked = True
         currentVideo.Pause()
@@ -120,6 +124,7 @@ Public Class Form1
     End Sub
 
     Private Sub mnuStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStop.Click, cmStop.Click
+        If currentVideo Is Nothing Then Return
         mnuStop.Checked = True
         cmStop.Checked = True
         currentVideo.Stop()
@@ -148,10 +153,12 @@ Public Class Form1
     End Sub
 
     Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
-        tb.Enabled = True
         mnuOpen.Checked = True
         OpenAviFile()
-        mnuOpen.Enabled = False
+        ' A cancelled dialog leaves currentVideo Nothing, so Open stays available and the seek bar off.
+        tb.Enabled = currentVideo IsNot Nothing
+        mnuOpen.Checked = tb.Enabled
+        mnuOpen.Enabled = Not tb.Enabled
     End Sub
     ''' <summary>
     ''' Starts in normal view with the seek bar disabled until a file is opened.
@@ -181,7 +188,7 @@ Public Class Form1
     End Sub
 
     Private Sub mnuNormal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNormal.Click, cmNormal.Click
-        currentVideo.Fullscreen = False
+        If currentVideo IsNot Nothing Then currentVideo.Fullscreen = False
         mnuNormal.Checked = True
         cmNormal.Checked = True
 
@@ -197,6 +204,7 @@ Public Class Form1
     End Sub
 
     Private Sub mnuFullscreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFullscreen.Click, cmFullscreen.Click
+        If currentVideo Is Nothing Then Return
         mnuFullscreen.Checked = True
         cmFullscreen.Checked = True
 
@@ -262,11 +270,10 @@ Public Class Form1
             videoProgress.Value = Convert.ToInt32(((currTime * 100) / total))
         End If
 
-        ' Remaining time as hh:mm:ss. Hours and minutes go through CLng, which rounds, while
-        ' seconds are truncated: 125.6 s left gives 126 for the first two parts and Int(5.6) = 5
-        ' for the last, so "00:02:05".
-        lblDuration.Text = Format(Int(CLng(currentVideo.Duration - currentVideo.CurrentPosition) \ 3600), "00") & ":" & _
-                           Format(Int(CLng(currentVideo.Duration - currentVideo.CurrentPosition) \ 60) Mod 60, "00") & ":" & _
+        ' Remaining time as hh:mm:ss, each part truncated: 125.6 s left gives Int(125.6 / 60) = 2
+        ' and Int(5.6) = 5, so "00:02:05".
+        lblDuration.Text = Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) / 3600), "00") & ":" & _
+                           Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) / 60) Mod 60, "00") & ":" & _
                            Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) Mod 60), "00").ToString
         If currentVideo.CurrentPosition >= currentVideo.Duration Then 'video playback will stop, set to 0 or on the blink position
             currentVideo.Stop() 'had to put this in or wouldn't seem to work
@@ -280,11 +287,13 @@ Public Class Form1
     Private Sub tbvolume_scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbVolume.Scroll
         ' The trackbar value is passed through unchanged, so its designer range of -10000 to 0
         ' bounds the volume.
+        If currentVideo Is Nothing Then Return
         myAudio = currentVideo.Audio
         myAudio.Volume = tbVolume.Value
     End Sub
 
     Private Sub tbbalance_scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBalance.Scroll
+        If currentVideo Is Nothing Then Return
         myAudio = currentVideo.Audio
         myAudio.Balance = tbBalance.Value
     End Sub
@@ -298,15 +307,15 @@ Public Class Form1
         Dim fileNameSize As Long
 
         fileNameSize = fileName.Length
-        ' Int truncates and "000" pads to at least three digits: 10,480,000 bytes gives "010 MB",
+        ' Int truncates and "000" pads to at least three digits: 10,485,760 bytes gives "010 MB",
         ' 734,003,200 bytes gives "700 MB".
-        lblLength.Text = Format(Int(fileNameSize / 1048000), "000") & " MB" 'returns the size in MB with at least 3 digits
+        lblLength.Text = Format(Int(fileNameSize / 1048576), "000") & " MB" 'returns the size in MB with at least 3 digits
 
     End Sub
 
     Private Sub ProperlyDispose()
         ' After this, every handler that reads currentVideo needs a fresh Open first.
-        currentVideo.Dispose()
+        If currentVideo IsNot Nothing Then currentVideo.Dispose()
         currentVideo = Nothing
         videoPlaying = False
         videoProgress.Value = 0
@@ -357,7 +366,7 @@ Public Class Form1
 
         fileInfoForm.txtFileSize.Text = lblLength.Text
         fileInfoForm.txtLength.Text = lblTime.Text
-        fileInfoForm.txtFrameWidth.Text = pnlVideo.Width
+        fileInfoForm.txtFrameWidth.Text = currentVideo.DefaultSize.Width
 
         fileInfoForm.Show()
 

@@ -22,8 +22,8 @@ Friend Module Driver
         Return player
     End Function
 
-    ''' <summary>Runs action; the modal window it opens gets reply typed in, if any, and is accepted.</summary>
-    Friend Function Answer(ByVal action As Action, Optional ByVal reply As String = Nothing) As Form
+    ''' <summary>Runs action; the modal window it opens gets reply typed in, if any, and is accepted or cancelled.</summary>
+    Friend Function Answer(ByVal action As Action, Optional ByVal reply As String = Nothing, Optional ByVal accept As Boolean = True) As Form
         Dim dialog As Form = Nothing
         Dim poll As New Timer With {.Interval = 50}
         AddHandler poll.Tick, Sub()
@@ -31,7 +31,7 @@ Friend Module Driver
                                   If dialog Is Nothing Then Return
                                   poll.Stop()
                                   If reply IsNot Nothing Then dialog.ActiveControl.Text = reply
-                                  dialog.AcceptButton.PerformClick()
+                                  Call If(accept, dialog.AcceptButton, dialog.CancelButton).PerformClick()
                               End Sub
         poll.Start()
         action()
@@ -83,7 +83,7 @@ Friend Module Driver
         End Using
     End Function
 
-    ''' <summary>Writes an AVI file whose main header holds the given frame time and count.</summary>
+    ''' <summary>Writes an AVI file whose main header holds the given frame time and count, and a frame width of 320.</summary>
     Friend Function MakeAvi(ByVal microSecondsPerFrame As Integer, ByVal frames As Integer, Optional ByVal size As Long = 0) As String
         Dim folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(folder)
@@ -91,7 +91,7 @@ Friend Module Driver
         Using w As New BinaryWriter(IO.File.Create(file))
             w.Write(Encoding.ASCII.GetBytes("RIFF")) : w.Write(0) : w.Write(Encoding.ASCII.GetBytes("AVI LIST")) : w.Write(0)
             w.Write(Encoding.ASCII.GetBytes("hdrlavih")) : w.Write(56) : w.Write(microSecondsPerFrame) : w.Write(New Byte(11) {})
-            w.Write(frames) : w.Write(New Byte(35) {})
+            w.Write(frames) : w.Write(New Byte(11) {}) : w.Write(320) : w.Write(New Byte(19) {})
             w.BaseStream.SetLength(Math.Max(size, w.BaseStream.Length))
         End Using
         Return file

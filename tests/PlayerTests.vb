@@ -4,8 +4,8 @@ Imports Xunit
 Public Class PlayerTests
     Implements IDisposable
 
-    ' 93135 frames of 40 ms: 3725.4 seconds, and 10,480,000 bytes on disk.
-    Private ReadOnly clip As String = MakeAvi(40000, 93135, 10480000)
+    ' 93135 frames of 40 ms: 3725.4 seconds, and 10,485,760 bytes on disk.
+    Private ReadOnly clip As String = MakeAvi(40000, 93135, 10485760)
     Private ReadOnly player As Form1 = StartPlayer()
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -37,6 +37,23 @@ Public Class PlayerTests
         Assert.False(player.mnuPlay.Enabled)
         Assert.True(player.mnuPause.Enabled)
         Assert.False(player.mnuOpen.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledOpenLeavesOpenAvailableAndNothingToPlay()
+        Answer(AddressOf player.mnuOpen.PerformClick, accept:=False)
+
+        Assert.True(player.mnuOpen.Enabled)
+        Assert.False(player.mnuOpen.Checked)
+        Assert.False(player.tb.Enabled)
+        Assert.False(player.mnuPlay.Checked)
+        player.mnuPause.PerformClick()
+        player.cmStop.PerformClick()
+        player.mnuPlay.PerformClick()
+        Assert.False(player.lblTimer.Enabled)
+
+        OpenVideo(player, clip)
+        Assert.Equal(clip, player.txtPlaying.Text)
     End Sub
 
     <Fact>
@@ -119,6 +136,8 @@ Public Class PlayerTests
 
     <Fact>
     Public Sub VolumeAndBalanceBarsSetTheAudio()
+        Raise(player.tbVolume, "OnScroll", EventArgs.Empty)
+        Raise(player.tbBalance, "OnScroll", EventArgs.Empty)
         OpenVideo(player, clip)
 
         player.tbVolume.Value = -2500
@@ -132,6 +151,8 @@ Public Class PlayerTests
 
     <Fact>
     Public Sub FullScreenDisablesFileInfoAndNormalViewBringsItBack()
+        player.mnuFullscreen.PerformClick()
+        Assert.True(player.mnuNormal.Checked)
         OpenVideo(player, clip)
 
         player.mnuFullscreen.PerformClick()
@@ -144,6 +165,12 @@ Public Class PlayerTests
         Assert.False(VideoOf(player).Fullscreen)
         Assert.True(player.mnuFileInfo.Enabled)
         Assert.False(player.mnuNormal.Enabled)
+
+        ' A video closed in full screen leaves Normal to bring the menus back.
+        player.mnuFullscreen.PerformClick()
+        player.mnuCloseVideo.PerformClick()
+        player.mnuNormal.PerformClick()
+        Assert.True(player.mnuFileInfo.Enabled)
     End Sub
 
     <Fact>
@@ -157,6 +184,12 @@ Public Class PlayerTests
         Assert.Equal("00:00:00", player.lblTime.Text)
         Assert.True(player.mnuOpen.Enabled)
         Assert.False(player.tb.Enabled)
+
+        player.mnuPlay.PerformClick()
+        player.mnuPause.PerformClick()
+        player.mnuStop.PerformClick()
+        player.cmCloseVideo.PerformClick()
+        Assert.Null(VideoOf(player))
     End Sub
 
     <Fact>
@@ -171,7 +204,7 @@ Public Class PlayerTests
         Assert.Equal("AVI FILE", info.txtExtension.Text)
         Assert.Equal("010 MB", info.txtFileSize.Text)
         Assert.Equal("1:2:5", info.txtLength.Text)
-        Assert.Equal(player.pnlVideo.Width.ToString(), info.txtFrameWidth.Text)
+        Assert.Equal("320", info.txtFrameWidth.Text)
         info.Button1.PerformClick()
         Assert.True(info.IsDisposed)
     End Sub

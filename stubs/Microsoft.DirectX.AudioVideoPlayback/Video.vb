@@ -18,10 +18,11 @@ Public Class Video
 
     ''' <summary>
     ''' Opens an AVI file: RIFF 'AVI ', then the hdrl list whose first chunk is avih, whose first
-    ''' field is microseconds per frame and fifth the total frames. Anything else is refused.
+    ''' field is microseconds per frame, fifth the total frames and ninth and tenth the frame width
+    ''' and height. Anything else is refused.
     ''' </summary>
     Public Sub New(ByVal fileName As String)
-        Dim header(55) As Byte
+        Dim header(71) As Byte
         Using stream As FileStream = File.OpenRead(fileName)
             If stream.Read(header, 0, header.Length) < header.Length OrElse _
                Encoding.ASCII.GetString(header, 0, 4) <> "RIFF" OrElse _
@@ -31,7 +32,11 @@ Public Class Video
             End If
         End Using
         Duration = BitConverter.ToUInt32(header, 32) * CDbl(BitConverter.ToUInt32(header, 48)) / 1000000
+        DefaultSize = New Drawing.Size(BitConverter.ToInt32(header, 64), BitConverter.ToInt32(header, 68))
     End Sub
+
+    ''' <summary>The frame size the file was made with.</summary>
+    Public ReadOnly Property DefaultSize As Drawing.Size
 
     ''' <summary>Length in seconds.</summary>
     Public ReadOnly Property Duration As Double
