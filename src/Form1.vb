@@ -303,13 +303,13 @@ Public Class Form1
     End Sub
 
     Private Sub GetFileLength()
-        Dim fileName As FileInfo = New FileInfo(fName)
-        Dim fileNameSize As Long
+        Dim file As FileInfo = New FileInfo(fName)
+        Dim fileSize As Long
 
-        fileNameSize = fileName.Length
+        fileSize = file.Length
         ' Int truncates and "000" pads to at least three digits: 10,485,760 bytes gives "010 MB",
         ' 734,003,200 bytes gives "700 MB".
-        lblLength.Text = Format(Int(fileNameSize / 1048576), "000") & " MB" 'returns the size in MB with at least 3 digits
+        lblLength.Text = Format(Int(fileSize / 1048576), "000") & " MB" 'returns the size in MB with at least 3 digits
 
     End Sub
 
@@ -355,14 +355,14 @@ Public Class Form1
             MessageBox.Show("Video is either 'Stopped of Paused'. Press Play")
             Exit Sub
         End If
-        Dim fileName As FileInfo = New FileInfo(fName)
-        fileInfoForm.Text = fileInfoForm.Text & fileName.Name
+        Dim file As FileInfo = New FileInfo(fName)
+        fileInfoForm.Text = fileInfoForm.Text & file.Name
 
         fileInfoForm.txtName.Text = fName
         fileInfoForm.txtExtension.Text = System.IO.Path.GetExtension(fName)
 
-        fileInfoForm.txtCreated.Text = fileName.CreationTime
-        fileInfoForm.txtModified.Text = fileName.LastWriteTime
+        fileInfoForm.txtCreated.Text = file.CreationTime
+        fileInfoForm.txtModified.Text = file.LastWriteTime
 
         fileInfoForm.txtFileSize.Text = lblLength.Text
         fileInfoForm.txtLength.Text = lblTime.Text
@@ -392,8 +392,8 @@ Public Class Form1
         Dim result As String = InputBox("Did you reactivate the screen saver ? Type Yes or No", _
                                              "Is ScreenSaver Active?", "No")
         If result = "No" Then
-            Dim rd As New ScreenSaverTest
-            rd.Show()
+            Dim screenSaverForm As New ScreenSaverTest
+            screenSaverForm.Show()
         Else
             FadeOut()
         End If
@@ -460,8 +460,8 @@ Public Class Form1
         Else
             mnuDeActivate.Text = "DeActivate ScreenSaver"
         End If
-        Dim rd As New ScreenSaverTest
-        rd.Show()
+        Dim screenSaverForm As New ScreenSaverTest
+        screenSaverForm.Show()
 
 
     End Sub
