@@ -274,7 +274,7 @@ Public Class Form1
         ' and Int(5.6) = 5, so "00:02:05".
         lblDuration.Text = Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) / 3600), "00") & ":" & _
                            Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) / 60) Mod 60, "00") & ":" & _
-                           Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) Mod 60), "00").ToString
+                           Format(Int((currentVideo.Duration - currentVideo.CurrentPosition) Mod 60), "00")
         If currentVideo.CurrentPosition >= currentVideo.Duration Then 'video playback will stop, set to 0 or on the blink position
             currentVideo.Stop() 'had to put this in or wouldn't seem to work
             ' ProperlyDispose clears currentVideo and disables this timer, so no later tick reads
@@ -409,7 +409,7 @@ Public Class Form1
         Dim per As Double
         Dim tot As Integer
         Dim frame As Integer
-        per = Convert.ToDouble(tb.Value) / 100
+        per = tb.Value / 100
         tot = Convert.ToInt32((currentVideo.Duration * 1000))
         ' Duration in ms times the slider fraction, then back to seconds. With tb at 25 and 120 s:
         ' 120000 * 0.25 / 1000 = 30. Assigning to the Integer rounds, so seeks land on whole
