@@ -3,7 +3,7 @@ Public Class ScreenSaverTest
     Private Delegate Sub SetTextCallback(ByVal [text] As String)
 
     Private killTimer As System.Threading.Timer
-    Private killState As Integer = 1
+    Private killState As Integer = RUNNING
     Private killPeriod As Integer = 8000
     Private timerState As Integer = STOPPED
     Private ssIsActive As Boolean = False
@@ -22,9 +22,9 @@ Public Class ScreenSaverTest
 
         ' Add any initialization after the InitializeComponent() call.
 
-        ' Create a timer that invokes KillTimer_Elapsed every `period'
+        ' Create a timer that invokes KillTimer_Elapsed every killPeriod
         ' milliseconds; it starts disabled.
-        killTimer = New System.Threading.Timer(AddressOf KillTimer_Elapsed, Nothing, -1, killPeriod)
+        killTimer = New System.Threading.Timer(AddressOf KillTimer_Elapsed, Nothing, System.Threading.Timeout.Infinite, killPeriod)
 
         ' The handle is captured once, when the form is built, and every tick compares against it.
         hThisWnd = ScreenSaver.GetForegroundWindow()
@@ -141,7 +141,7 @@ Public Class ScreenSaverTest
             entryScreensaverTimeout.Enabled = False
             buttonStartStopTimer.Text = "Stop Timer"
         Else
-            killTimer.Change(-1, killPeriod)
+            killTimer.Change(System.Threading.Timeout.Infinite, killPeriod)
             entryKillPeriod.Enabled = True
             entryScreensaverTimeout.Enabled = True
             buttonStartStopTimer.Text = "Start Timer"
